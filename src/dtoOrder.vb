@@ -27,11 +27,11 @@ Public Class dtoOrder
     End Property
 
     Private _CompanyName As String
-    Public Property CompanyName()
+    Public Property CompanyName() As String
         Get
             Return _CompanyName
         End Get
-        Set(ByVal value)
+        Set(ByVal value As String)
             _CompanyName = value
         End Set
     End Property

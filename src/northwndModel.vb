@@ -5,6 +5,12 @@ Imports System.Data.EntityClient
 Imports System.ComponentModel
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization
+
+<Assembly: EdmSchemaAttribute()>
+<Assembly: EdmRelationshipAttribute("northwndModel", "FK_Orders_Customers", "Customers", System.Data.Metadata.Edm.RelationshipMultiplicity.ZeroOrOne, GetType(Customers), "Orders", System.Data.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Orders))>
+<Assembly: EdmRelationshipAttribute("northwndModel", "FK_Order_Details_Orders", "Orders", System.Data.Metadata.Edm.RelationshipMultiplicity.One, GetType(Orders), "Order_Details", System.Data.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Order_Details), True)>
+<Assembly: EdmRelationshipAttribute("northwndModel", "FK_Order_Details_Products", "Products", System.Data.Metadata.Edm.RelationshipMultiplicity.One, GetType(Products), "Order_Details", System.Data.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Order_Details), True)>
+
 ''' <summary>
 ''' Every constructor passes the container name "northwndEntities". It must match the entity
 ''' container in the model metadata, or the entity set names used below will not resolve.
