@@ -21,4 +21,4 @@ nginx_pid=$!
 trap 'kill $nginx_pid $mono_pid 2>/dev/null; wait; rm -f "$run/start.pid"' EXIT
 trap 'exit 0' INT TERM
 echo "Serving http://127.0.0.1:$port/DisplayOrders.aspx"
-wait
+wait -n

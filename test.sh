@@ -12,6 +12,7 @@ for i in $(seq 120); do
     curl -sf -o /dev/null "${NORTHWIND_URL}DisplayOrders.aspx" && break
     sleep 1
 done
+curl -sf -o /dev/null "${NORTHWIND_URL}DisplayOrders.aspx" || { cat .run-test.log; exit 1; }
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 status=0
 mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/NorthwindTests.dll | tee .run-test.out || status=$?

@@ -1,7 +1,8 @@
 ' Bridge for a gap of Mono: its enableWebScript reads every request parameter from a member named "d"
 ' and rejects {"CustId":"..."}. Placed after <enableWebScript/> in Web.config, this endpoint behavior
 ' gives each operation a request formatter that reads the JSON members named after the contract's
-' parameters; replies are still written by enableWebScript's own formatter ({"d":...}).
+' parameters; replies are still written by enableWebScript's own formatter ({"d":...}). It also
+' clears the ambient transaction that Mono's WCF can leave on a pool thread (see DeserializeRequest).
 Imports System.Runtime.Serialization.Json
 Imports System.ServiceModel.Channels
 Imports System.ServiceModel.Configuration
@@ -54,6 +55,10 @@ Public Class NamedJsonParametersFormatter
     End Sub
 
     Public Sub DeserializeRequest(ByVal message As Message, ByVal parameters() As Object) Implements IDispatchMessageFormatter.DeserializeRequest
+        ' Mono's WCF leaves a transaction scope open on a pool thread that opened a listener; an
+        ' operation run later on that thread would enlist its EF work in that never-ending
+        ' transaction and keep the in-memory tables locked.
+        Transactions.Transaction.Current = Nothing
         ' The JSON object arrives mapped to XML: <root type="object"><CustId>...</CustId></root>.
         Dim body = message.GetReaderAtBodyContents()
         body.ReadStartElement()
