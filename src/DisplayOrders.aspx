@@ -73,8 +73,10 @@
                     if (saved) {
                         rows.each(function (i) { $(this).data("order", changed[i]); });
                         showYear();
+                    } else {
+                        $("#lstCustomers").change();
                     }
-                    $("#UpdateLabel").text(saved ? changed.length + " order(s) updated." : "The orders were not updated.");
+                    $("#UpdateLabel").text(saved ? changed.length + " order(s) updated." : "An order was no longer there; the others were updated.");
                 });
             });
         });
