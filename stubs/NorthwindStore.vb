@@ -7,10 +7,11 @@ Public Module NorthwindStore
 
     Public Sub Start()
         AddHandler AppDomain.CurrentDomain.ResourceResolve, AddressOf ResolveSchemaResource
-        Dim db As New northwndEntities
-        If Not db.DatabaseExists() Then
-            db.CreateDatabase()
-        End If
+        Using db As New northwndEntities
+            If Not db.DatabaseExists() Then
+                db.CreateDatabase()
+            End If
+        End Using
     End Sub
 
     Private Function ResolveSchemaResource(ByVal sender As Object, ByVal args As ResolveEventArgs) As Reflection.Assembly
